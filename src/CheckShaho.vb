@@ -369,12 +369,6 @@ Public Class CheckShaho
         If GetBirthDay(CompCode, SyoriMon, ShainCD, Birthday) = False Then
             Return False
         End If
-        '現金、給与、賞与の場合、支給年月日を取得
-        If ((SyoriMon >= 14 And SyoriMon <= 18) Or (SyoriMon >= 34 And SyoriMon <= 38) Or (SyoriMon >= 54 And SyoriMon <= 58)) Then
-            If GetSikyuYmd(CompCode, SyoriMon, SikyuYmd) = False Then
-                Return False
-            End If
-        End If
         '年齢計算
         Find_Age(Birthday, Age)
         '介護保険
@@ -427,6 +421,10 @@ Public Class CheckShaho
         ShainEdCD = ShainEdCode
         ShozokuStCD = ShozokuStCode
         ShozokuEdCD = ShozokuEdCode
+        '選択された会社・処理年月の会社別運用情報テーブル読込
+        If GetSF010() = False Then
+            Return False
+        End If
         '該当社員判定処理
         intRtn = GetShain(0)
         Select Case intRtn
@@ -923,6 +921,12 @@ Public Class CheckShaho
             Else
                 Return False
             End If
+            '現金、給与、賞与の場合、支給年月日を取得
+            If ((SyoriMon >= 14 And SyoriMon <= 18) Or (SyoriMon >= 34 And SyoriMon <= 38) Or (SyoriMon >= 54 And SyoriMon <= 58)) Then
+                If GetSikyuYmd(CompCode, SyoriMon, SikyuYmd) = False Then
+                    Return False
+                End If
+            End If
             Return True
 
         Catch ex As Exception
@@ -948,7 +952,7 @@ Public Class CheckShaho
         '========================================================================
         Dim intHantei As Integer
 
-        ' These three SyoriMon ranges are the same ones for which ShahoChosyuCkeck reads SikyuYmd.
+        ' These three SyoriMon ranges are the same ones for which GetSF010 reads SikyuYmd.
         ' The pay date is used for them and the period end for all other months, so the ranges in
         ' the four places must stay in step.
         If (SyoriMon >= 14 And SyoriMon <= 18) Or
