@@ -581,10 +581,9 @@ Public Class CheckShaho
                                             zkkaigohokenpremiumhanngk,
                                             zknkoseinenkinpremiumhanngk)
 
-            ' A lookup error still returns True, with both amounts left at 0 from the loop start.
             ' GetKF075 has already shown the error message.
             If intRtn = KYS_RTN_ERROR Then
-                Return True
+                Return False
             End If
             '料率テーブルがない場合　処理中断
             If intRtn = KYS_RTN_NODATA Then
@@ -1412,10 +1411,9 @@ Public Class CheckShaho
             If intRtn = KYS_RTN_NODATA Then
                 Continue For
             End If
-            ' A missing SF210 row ends the whole run with a normal result, so later employees in
-            ' m_SF200Data are not updated.
+            ' An employee without an SF210 row is skipped; 次の社員へ
             If SetDataBinding2(m_SF200Data.Item(ixDT).ShainCode) = False Then
-                Return KYS_RTN_NORMAL
+                Continue For
             End If
             ' The Nenkin value from the loaded SF210 row is subtracted from the pension half
             ' amount below.

@@ -266,9 +266,9 @@ Public Class KyShahoChk
                 ' come before them for every employee.
                 Call Find_Age(intBirthday, Age)
 
-                ' Processing-month values 1–13, 21–34 and 41–53 are checked against calculated
+                ' Processing-month values 1–13, 21–33 and 41–53 are checked against calculated
                 ' amounts in SF210. Any other value compares only the master flag with the age.
-                If KyShahoChk.SyoriMon <= 13 OrElse (KyShahoChk.SyoriMon >= 21 AndAlso SyoriMon <= 34) OrElse (KyShahoChk.SyoriMon >= 41 AndAlso KyShahoChk.SyoriMon <= 53) Then
+                If KyShahoChk.SyoriMon <= 13 OrElse (KyShahoChk.SyoriMon >= 21 AndAlso SyoriMon <= 33) OrElse (KyShahoChk.SyoriMon >= 41 AndAlso KyShahoChk.SyoriMon <= 53) Then
                     '↓ベースでの処理
                     iRet = CheckSf101(intShainCode, 3, lKin)
                     If iRet = KYS_RTN_ERROR Then

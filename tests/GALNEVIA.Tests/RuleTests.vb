@@ -131,6 +131,19 @@ Public Class RuleTests
         Assert.Equal({"-1,-1,-1", "4567,0,9150", "-1,-1,-1", "-1,-1,-1", "-1,-1,-1", "-1,-1,-1", "4567,0,9150", "4567,0,9150", "-1,-1,-1"}, written)
     End Sub
 
+    <Fact>
+    Public Sub ShahoJidoSet_SkipsOnlyAnEmployeeWithoutAnSF210Row()
+        AddJidoSetCompany(214)
+        For shain As Integer = 1 To 3
+            AddEmployee(214, 5, shain, 19940401)
+        Next
+        Scalar("DELETE FROM SF210 WHERE 会社コード = 214 AND 社員コード = 2")
+
+        Assert.True(CheckShaho.ShahoJidoSet(Connection(), 214, 5, 1, 3, 101, 101))
+
+        Assert.Equal({"4567,0,9150", Nothing, "4567,0,9150"}, {Premiums(214, 5, 1), Premiums(214, 5, 2), Premiums(214, 5, 3)})
+    End Sub
+
     ' Health, care and pension from the half premiums 4567.50, 5477.01 (with care) and 9150.51.
     <Theory>
     <InlineData(0, "4567,909,9150")>
@@ -180,6 +193,20 @@ Public Class RuleTests
         Assert.Equal({10954 - 5477, 18301 - 9151}, {kenkoKin, koseiKin})
         Assert.True(CheckShaho.KaisyaShahoGet(Connection(), 212, 5, 2, kenkoKin, koseiKin))
         Assert.Equal({0, 0}, {kenkoKin, koseiKin})
+    End Sub
+
+    <Fact>
+    Public Sub KaisyaShahoGet_ReturnsFalseWhenTheSF075ReadFails()
+        AddCompany(215, 5, 20240501, 20240531)
+        AddEmployee(215, 5, 1, 19790401)
+        Dim kenkoKin, koseiKin As Integer
+
+        Scalar("ALTER TABLE SF075 RENAME TO SF075_AWAY")
+        Try
+            Assert.False(CheckShaho.KaisyaShahoGet(Connection(), 215, 5, 1, kenkoKin, koseiKin))
+        Finally
+            Scalar("ALTER TABLE SF075_AWAY RENAME TO SF075")
+        End Try
     End Sub
 
     <Fact>
