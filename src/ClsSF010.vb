@@ -1200,7 +1200,7 @@ Public Class ClsSF010
         Me.SyoyoMeisaiPaper = ElrezoFunc.CnvCInt(p_drw("賞与明細書用紙"), 0)
         Me.NmlPaper = ElrezoFunc.CnvCInt(p_drw("通常用紙"), 0)
         Me.HokenHifu = ElrezoFunc.CnvCInt(p_drw("雇用保険配賦区分"), 0)
-        Me.CompNmPrintYn = p_drw("明細書社名印刷有無")
+        Me.CompNmPrintYn = ElrezoFunc.CnvCInt(p_drw("明細書社名印刷有無"), 0)
         Me.YukyuKanriYn = ElrezoFunc.CnvCInt(p_drw("有休管理有無"), 0)
         Me.HasuYokinYn = ElrezoFunc.CnvCInt(p_drw("端数預金処理有無"), 0)
         Me.HasuYokinKin = ElrezoFunc.CnvCInt(p_drw("端数預金金額円未満"), 0)

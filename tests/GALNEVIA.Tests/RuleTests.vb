@@ -144,6 +144,18 @@ Public Class RuleTests
         Assert.Equal({"4567,0,9150", Nothing, "4567,0,9150"}, {Premiums(214, 5, 1), Premiums(214, 5, 2), Premiums(214, 5, 3)})
     End Sub
 
+    <Fact>
+    Public Sub ShahoJidoSet_ReadsANullSF010ColumnAsZero()
+        AddJidoSetCompany(216)
+        AddEmployee(216, 5, 1, 19940401)
+        Scalar("UPDATE SF010 SET 明細書社名印刷有無 = NULL WHERE 会社コード = 216")
+
+        Assert.True(CheckShaho.ShahoJidoSet(Connection(), 216, 5, 1, 1, 101, 101))
+
+        Assert.Equal("4567,0,9150", Premiums(216, 5, 1))
+        Assert.Equal(0, CInt(Scalar("SELECT 明細書社名印刷有無 FROM SF010 WHERE 会社コード = 216")))
+    End Sub
+
     ' Health, care and pension from the half premiums 4567.50, 5477.01 (with care) and 9150.51.
     <Theory>
     <InlineData(0, "4567,909,9150")>
