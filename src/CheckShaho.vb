@@ -595,7 +595,7 @@ Public Class CheckShaho
             ' When care applies, the difference is taken from the care-inclusive columns and
             ' placed in intKenko instead of the plain health columns.
             If KaigoFlg = 1 Then
-                If SyoyoKaigoHasu = 0 Then
+                If SyoyoKaigoHasu = KYS_RYOGAKUHASU_KIRISUTE Then
                     intStart = CnvCInt(bkkaigohokenpremiumhanngk, 0)
                     intEnd = CnvCInt(zkkaigohokenpremiumhanngk, 0)
                 Else
@@ -604,7 +604,7 @@ Public Class CheckShaho
                 End If
                 intKenko = intEnd - intStart
             ElseIf KenkoFlg = 1 Then
-                If SyoyoHokenHasu = 0 Then
+                If SyoyoHokenHasu = KYS_RYOGAKUHASU_KIRISUTE Then
                     intStart = CnvCInt(bkkenkohokenpremiumhanngk, 0)
                     intEnd = CnvCInt(zkkenkohokenpremiumhanngk, 0)
                 Else
@@ -618,7 +618,7 @@ Public Class CheckShaho
             ' intKosei is full minus half of the pension columns, each converted after adding the
             ' rounding setting ÷ 100.
             If KoseiFlg = 1 Then
-                If SyoyoKouseHasu = 0 Then
+                If SyoyoKouseHasu = KYS_RYOGAKUHASU_KIRISUTE Then
                     intStart = CnvCInt(bknkoseinenkinpremiumhanngk, 0)
                     intEnd = CnvCInt(zknkoseinenkinpremiumhanngk, 0)
                 Else
@@ -1424,7 +1424,7 @@ Public Class CheckShaho
                 ' amount of 4,567.50: setting 0 gives 4,567, 50 gives 4,568, 49 gives 4,567
                 ' (4,567.99), 99 gives 4,568. With 49, 4,567.75 becomes 4,568.24 and floors to
                 ' 4,568.
-                If SyoyoHokenHasu = 0 Then
+                If SyoyoHokenHasu = KYS_RYOGAKUHASU_KIRISUTE Then
                     intKenko = CnvCInt(Math.Floor(bkkenkohokenpremiumhanngk), 0)
                 Else
                     intKenko = CnvCInt(Math.Floor(bkkenkohokenpremiumhanngk + (SyoyoHokenHasu / 100)), 0)
@@ -1440,7 +1440,7 @@ Public Class CheckShaho
                 ' setting, the floored care-inclusive half minus the already rounded intKenko is
                 ' used, so health plus care equals that floored half.
                 If KenCode <> 48 Then
-                    If SyoyoKaigoHasu = 0 Then
+                    If SyoyoKaigoHasu = KYS_RYOGAKUHASU_KIRISUTE Then
                         intKaigo = CnvCInt(Math.Floor(bkkaigohokenpremiumhanngk - bkkenkohokenpremiumhanngk), 0)
                     Else
                         intKaigo = CnvCInt(Math.Floor(bkkaigohokenpremiumhanngk + (SyoyoKaigoHasu / 100)), 0)
@@ -1467,7 +1467,7 @@ Public Class CheckShaho
 
             '厚生年金保険
             If KoseiFlg = 1 Then
-                If SyoyoKouseHasu = 0 Then
+                If SyoyoKouseHasu = KYS_RYOGAKUHASU_KIRISUTE Then
                     ' Pension is the pension half amount, plus the setting ÷ 100 when one is set,
                     ' minus intKousei, then floored.
                     intKosei = CnvCInt(Math.Floor(bknkoseinenkinpremiumhanngk - intKousei), 0)

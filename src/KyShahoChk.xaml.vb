@@ -91,10 +91,10 @@ Public Class KyShahoChk
             iRet = Me.MakeDspdata
             ' Setting DialogResult works only when the window was opened with ShowDialog.
             ' Otherwise WPF throws InvalidOperationException.
-            If iRet = -1 Then
+            If iRet = KYS_RTN_ERROR Then
                 DialogResult = False
                 Close()
-            ElseIf iRet = 1 Then
+            ElseIf iRet = KYS_RTN_NODATA Then
                 DialogResult = True
                 Close()
             End If
@@ -794,7 +794,7 @@ Public Class KyShahoChk
             Case 3
                 iHani = KYS_KENKO_KOU
             Case Else
-                Return 1
+                Return KYS_RTN_NODATA
         End Select
 
         With strSQL
