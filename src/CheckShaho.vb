@@ -428,7 +428,7 @@ Public Class CheckShaho
         '該当社員判定処理
         intRtn = GetShain(0)
         Select Case intRtn
-            Case = KYS_RTN_ERROR
+            Case KYS_RTN_ERROR
                 Return False
             Case KYS_RTN_NODATA
                 Return True
@@ -501,7 +501,6 @@ Public Class CheckShaho
         Dim KaigoFlg As Integer
         Dim KenkoFlg As Integer
         Dim KoseiFlg As Integer
-        Dim Hasu As Integer
         Dim HoshuKin As Integer
         Dim bknkoseinenkinpremiumhanngk As Decimal
         Dim bkkaigohokenpremiumhanngk As Decimal
@@ -531,7 +530,7 @@ Public Class CheckShaho
         '該当社員判定処理
         intRtn = GetShain(1)
         Select Case intRtn
-            Case = KYS_RTN_ERROR
+            Case KYS_RTN_ERROR
                 Return False
             Case KYS_RTN_NODATA
                 Return True
@@ -814,7 +813,6 @@ Public Class CheckShaho
         Dim iMonth As Integer
         Dim iDay As Integer
         Dim iSDate As Integer
-        Dim iEDate As Integer
 
         Dim iSYear As Integer
         Dim iSMonth As Integer
@@ -1180,7 +1178,6 @@ Public Class CheckShaho
         Dim strSQL As New StringBuilder
         Dim tb As DataTable
         Dim row As DataRow
-        Dim ixRow As Integer
 
 
         With strSQL
@@ -1224,9 +1221,9 @@ Public Class CheckShaho
             For Each row In tb.Rows()
 
                 Dim dat As New ClsSF200List
-                dat.ShainCode = (CnvCInt(row("社員コード"), 0))
-                dat.BirthDate = (CnvCInt(row("生年月日"), 0))
-                dat.Tokyuu = (CnvCInt(row("健康保険厚生年金等級"), 0))
+                dat.ShainCode = CnvCInt(row("社員コード"), 0)
+                dat.BirthDate = CnvCInt(row("生年月日"), 0)
+                dat.Tokyuu = CnvCInt(row("健康保険厚生年金等級"), 0)
                 m_SF200Data.Add(dat)
             Next
             Return KYS_RTN_NORMAL
