@@ -502,12 +502,12 @@ Public Class CheckShaho
         Dim KenkoFlg As Integer
         Dim KoseiFlg As Integer
         Dim HoshuKin As Integer
-        Dim bknkoseinenkinpremiumhanngk As Decimal
-        Dim bkkaigohokenpremiumhanngk As Decimal
-        Dim bkkenkohokenpremiumhanngk As Decimal
-        Dim zknkoseinenkinpremiumhanngk As Decimal
-        Dim zkkaigohokenpremiumhanngk As Decimal
-        Dim zkkenkohokenpremiumhanngk As Decimal
+        Dim KoseiSpn As Decimal
+        Dim KaiKenkoSpn As Decimal
+        Dim KenkoSpn As Decimal
+        Dim KoseiZen As Decimal
+        Dim KaiKenkoZen As Decimal
+        Dim KenkoZen As Decimal
         Dim intStart As Integer
         Dim intEnd As Integer
         Dim intKenko As Integer
@@ -573,12 +573,12 @@ Public Class CheckShaho
             End If
 
             intRtn = GetKF075(m_SF200Data.Item(ixDT).Tokyuu, HoshuKin,
-                                            bkkenkohokenpremiumhanngk,
-                                            bkkaigohokenpremiumhanngk,
-                                            bknkoseinenkinpremiumhanngk,
-                                            zkkenkohokenpremiumhanngk,
-                                            zkkaigohokenpremiumhanngk,
-                                            zknkoseinenkinpremiumhanngk)
+                                            KenkoSpn,
+                                            KaiKenkoSpn,
+                                            KoseiSpn,
+                                            KenkoZen,
+                                            KaiKenkoZen,
+                                            KoseiZen)
 
             ' GetKF075 has already shown the error message.
             If intRtn = KYS_RTN_ERROR Then
@@ -595,20 +595,20 @@ Public Class CheckShaho
             ' placed in intKenko instead of the plain health columns.
             If KaigoFlg = 1 Then
                 If SyoyoKaigoHasu = KYS_RYOGAKUHASU_KIRISUTE Then
-                    intStart = CnvCInt(bkkaigohokenpremiumhanngk, 0)
-                    intEnd = CnvCInt(zkkaigohokenpremiumhanngk, 0)
+                    intStart = CnvCInt(KaiKenkoSpn, 0)
+                    intEnd = CnvCInt(KaiKenkoZen, 0)
                 Else
-                    intStart = CnvCInt(bkkaigohokenpremiumhanngk + (SyoyoKaigoHasu / 100), 0)
-                    intEnd = CnvCInt(zkkaigohokenpremiumhanngk + (SyoyoKaigoHasu / 100), 0)
+                    intStart = CnvCInt(KaiKenkoSpn + (SyoyoKaigoHasu / 100), 0)
+                    intEnd = CnvCInt(KaiKenkoZen + (SyoyoKaigoHasu / 100), 0)
                 End If
                 intKenko = intEnd - intStart
             ElseIf KenkoFlg = 1 Then
                 If SyoyoHokenHasu = KYS_RYOGAKUHASU_KIRISUTE Then
-                    intStart = CnvCInt(bkkenkohokenpremiumhanngk, 0)
-                    intEnd = CnvCInt(zkkenkohokenpremiumhanngk, 0)
+                    intStart = CnvCInt(KenkoSpn, 0)
+                    intEnd = CnvCInt(KenkoZen, 0)
                 Else
-                    intStart = CnvCInt(bkkenkohokenpremiumhanngk + (SyoyoHokenHasu / 100), 0)
-                    intEnd = CnvCInt(zkkenkohokenpremiumhanngk + (SyoyoHokenHasu / 100), 0)
+                    intStart = CnvCInt(KenkoSpn + (SyoyoHokenHasu / 100), 0)
+                    intEnd = CnvCInt(KenkoZen + (SyoyoHokenHasu / 100), 0)
                 End If
                 intKenko = intEnd - intStart
             Else
@@ -618,11 +618,11 @@ Public Class CheckShaho
             ' rounding setting ÷ 100.
             If KoseiFlg = 1 Then
                 If SyoyoKouseHasu = KYS_RYOGAKUHASU_KIRISUTE Then
-                    intStart = CnvCInt(bknkoseinenkinpremiumhanngk, 0)
-                    intEnd = CnvCInt(zknkoseinenkinpremiumhanngk, 0)
+                    intStart = CnvCInt(KoseiSpn, 0)
+                    intEnd = CnvCInt(KoseiZen, 0)
                 Else
-                    intStart = CnvCInt(bknkoseinenkinpremiumhanngk + (SyoyoKouseHasu / 100), 0)
-                    intEnd = CnvCInt(zknkoseinenkinpremiumhanngk + (SyoyoKouseHasu / 100), 0)
+                    intStart = CnvCInt(KoseiSpn + (SyoyoKouseHasu / 100), 0)
+                    intEnd = CnvCInt(KoseiZen + (SyoyoKouseHasu / 100), 0)
                 End If
                 intKosei = intEnd - intStart
                 Exit For
@@ -1336,12 +1336,12 @@ Public Class CheckShaho
         Dim KenkoFlg As Integer
         Dim KoseiFlg As Integer
         Dim HoshuKin As Integer
-        Dim bknkoseinenkinpremiumhanngk As Decimal
-        Dim bkkaigohokenpremiumhanngk As Decimal
-        Dim bkkenkohokenpremiumhanngk As Decimal
-        Dim zknkoseinenkinpremiumhanngk As Decimal
-        Dim zkkaigohokenpremiumhanngk As Decimal
-        Dim zkkenkohokenpremiumhanngk As Decimal
+        Dim KoseiSpn As Decimal
+        Dim KaiKenkoSpn As Decimal
+        Dim KenkoSpn As Decimal
+        Dim KoseiZen As Decimal
+        Dim KaiKenkoZen As Decimal
+        Dim KenkoZen As Decimal
 
         Dim intKenko As Integer
         Dim intKaigo As Integer
@@ -1394,12 +1394,12 @@ Public Class CheckShaho
             End If
 
             intRtn = GetKF075(m_SF200Data.Item(ixDT).Tokyuu, HoshuKin,
-                                            bkkenkohokenpremiumhanngk,
-                                            bkkaigohokenpremiumhanngk,
-                                            bknkoseinenkinpremiumhanngk,
-                                            zkkenkohokenpremiumhanngk,
-                                            zkkaigohokenpremiumhanngk,
-                                            zknkoseinenkinpremiumhanngk)
+                                            KenkoSpn,
+                                            KaiKenkoSpn,
+                                            KoseiSpn,
+                                            KenkoZen,
+                                            KaiKenkoZen,
+                                            KoseiZen)
 
             If intRtn = KYS_RTN_ERROR Then
                 Return KYS_RTN_ERROR
@@ -1422,9 +1422,9 @@ Public Class CheckShaho
                 ' (4,567.99), 99 gives 4,568. With 49, 4,567.75 becomes 4,568.24 and floors to
                 ' 4,568.
                 If SyoyoHokenHasu = KYS_RYOGAKUHASU_KIRISUTE Then
-                    intKenko = CnvCInt(Math.Floor(bkkenkohokenpremiumhanngk), 0)
+                    intKenko = CnvCInt(Math.Floor(KenkoSpn), 0)
                 Else
-                    intKenko = CnvCInt(Math.Floor(bkkenkohokenpremiumhanngk + (SyoyoHokenHasu / 100)), 0)
+                    intKenko = CnvCInt(Math.Floor(KenkoSpn + (SyoyoHokenHasu / 100)), 0)
                 End If
             Else
                 intKenko = 0
@@ -1438,9 +1438,9 @@ Public Class CheckShaho
                 ' used, so health plus care equals that floored half.
                 If KenCode <> 48 Then
                     If SyoyoKaigoHasu = KYS_RYOGAKUHASU_KIRISUTE Then
-                        intKaigo = CnvCInt(Math.Floor(bkkaigohokenpremiumhanngk - bkkenkohokenpremiumhanngk), 0)
+                        intKaigo = CnvCInt(Math.Floor(KaiKenkoSpn - KenkoSpn), 0)
                     Else
-                        intKaigo = CnvCInt(Math.Floor(bkkaigohokenpremiumhanngk + (SyoyoKaigoHasu / 100)), 0)
+                        intKaigo = CnvCInt(Math.Floor(KaiKenkoSpn + (SyoyoKaigoHasu / 100)), 0)
                         intKaigo = intKaigo - intKenko
                     End If
                 Else
@@ -1459,7 +1459,7 @@ Public Class CheckShaho
             ' one rounded care-inclusive figure. Example: 8,000.25 + 0.50 − 1,200 = 6,800.75,
             ' floored to 6,800.
             If intKaigo <> 0 AndAlso KenCode = 48 Then
-                intKenko = CnvCInt(Math.Floor(bkkaigohokenpremiumhanngk + (SyoyoHokenHasu / 100) - intKaigo), 0)
+                intKenko = CnvCInt(Math.Floor(KaiKenkoSpn + (SyoyoHokenHasu / 100) - intKaigo), 0)
             End If
 
             '厚生年金保険
@@ -1467,9 +1467,9 @@ Public Class CheckShaho
                 If SyoyoKouseHasu = KYS_RYOGAKUHASU_KIRISUTE Then
                     ' Pension is the pension half amount, plus the setting ÷ 100 when one is set,
                     ' minus intKousei, then floored.
-                    intKosei = CnvCInt(Math.Floor(bknkoseinenkinpremiumhanngk - intKousei), 0)
+                    intKosei = CnvCInt(Math.Floor(KoseiSpn - intKousei), 0)
                 Else
-                    intKosei = CnvCInt(Math.Floor(bknkoseinenkinpremiumhanngk + (SyoyoKouseHasu / 100) - intKousei), 0)
+                    intKosei = CnvCInt(Math.Floor(KoseiSpn + (SyoyoKouseHasu / 100) - intKousei), 0)
                 End If
             Else
                 intKosei = 0
