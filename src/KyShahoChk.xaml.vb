@@ -146,8 +146,8 @@ Public Class KyShahoChk
 
             ' A value that is not a valid date throws here. Neither Find_Age nor MakeDspdata
             ' catches it, so the exception reaches the Loaded handler.
-            Dim NowDate As DateTime = DateTime.Parse(String.Format("{0}/{1}/{2}", iBirthDay_Y, iBirthDay_M, iBirthDay_D))
-            Dim iNextDay As Integer = CInt(NowDate.AddDays(-1).ToString("yyyyMMdd"))
+            Dim BirthDate As DateTime = DateTime.Parse(String.Format("{0}/{1}/{2}", iBirthDay_Y, iBirthDay_M, iBirthDay_D))
+            Dim iDayBefore As Integer = CInt(BirthDate.AddDays(-1).ToString("yyyyMMdd"))
 
             iNow_Y = iBirthDay \ 10000
             iNow_M = (iBirthDay Mod 10000) \ 100
@@ -195,11 +195,11 @@ Public Class KyShahoChk
 
             If dtCOMPNAME.Rows.Count > 0 Then
                 ' If several SF010 rows match, the values from the last row are kept.
-                For Each drKengen As DataRow In dtCOMPNAME.Rows
-                    f_strCompName = CKRBASELIBRARY.ElrezoFunc.CnvCStr(drKengen("会社名"), "")
-                    KyShahoChk.NippoStartDay = CKRBASELIBRARY.ElrezoFunc.CnvCInt(drKengen("作業日報期間開始"), 0)
-                    KyShahoChk.NippoEndDay = CKRBASELIBRARY.ElrezoFunc.CnvCInt(drKengen("作業日報期間終了"), 0)
-                    KyShahoChk.KyusyokuKbn = CKRBASELIBRARY.ElrezoFunc.CnvCInt(drKengen("休職者処理区分"), 0)
+                For Each drComp As DataRow In dtCOMPNAME.Rows
+                    f_strCompName = CKRBASELIBRARY.ElrezoFunc.CnvCStr(drComp("会社名"), "")
+                    KyShahoChk.NippoStartDay = CKRBASELIBRARY.ElrezoFunc.CnvCInt(drComp("作業日報期間開始"), 0)
+                    KyShahoChk.NippoEndDay = CKRBASELIBRARY.ElrezoFunc.CnvCInt(drComp("作業日報期間終了"), 0)
+                    KyShahoChk.KyusyokuKbn = CKRBASELIBRARY.ElrezoFunc.CnvCInt(drComp("休職者処理区分"), 0)
                 Next
             Else
                 Return False
@@ -739,7 +739,7 @@ Public Class KyShahoChk
     Private Function GetSyainKeisanAll(ByVal CkeKbn As Integer, ByVal intStrTuki As Integer, ByVal intEndTuki As Integer, ByVal intShainCode As Integer, ByRef intAns As Integer) As Integer
         Dim strKIN As String
         Dim strKINMei As String
-        Dim strIPM As String
+        Dim strSQL As String
 
         Select Case CkeKbn
             Case 1
@@ -758,13 +758,13 @@ Public Class KyShahoChk
         ' every employee of the company, and intShainCode is not used there. An unknown CkeKbn
         ' returns 1 and leaves intAns unchanged.
         If intStrTuki = intEndTuki Then
-            strIPM = String.Format("SELECT ISNULL({0},0) AS {1} FROM SF210 WHERE 会社コード = {2} AND 処理月数 = {3} AND 社員コード = {4} ", strKIN, strKINMei, KyShahoChk.CompCode, intStrTuki, intShainCode)
+            strSQL = String.Format("SELECT ISNULL({0},0) AS {1} FROM SF210 WHERE 会社コード = {2} AND 処理月数 = {3} AND 社員コード = {4} ", strKIN, strKINMei, KyShahoChk.CompCode, intStrTuki, intShainCode)
         Else
-            strIPM = String.Format("SELECT SUM(ISNULL({0},0)) AS {1} FROM SF210 WHERE 会社コード = {2} AND 処理月数 BETWEEN {3} AND {4} ", strKIN, strKINMei, KyShahoChk.CompCode, intStrTuki, intEndTuki)
+            strSQL = String.Format("SELECT SUM(ISNULL({0},0)) AS {1} FROM SF210 WHERE 会社コード = {2} AND 処理月数 BETWEEN {3} AND {4} ", strKIN, strKINMei, KyShahoChk.CompCode, intStrTuki, intEndTuki)
         End If
 
         Try
-            intAns = ElrezoFunc.CnvCInt(f_clsConKyu.ExecuteScaler(strIPM), 0)
+            intAns = ElrezoFunc.CnvCInt(f_clsConKyu.ExecuteScaler(strSQL), 0)
         Catch ex As Exception
             ElrezoMessage.ShowErrorMessage(ex, "")
             Return KYS_RTN_ERROR
